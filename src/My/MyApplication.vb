@@ -20,7 +20,9 @@ Namespace My
             Dim SplashScreen As New splash
             SplashScreen.Show()
             ' Forces an immediate paint, because Sleep blocks this thread and the splash would
-            ' otherwise show unpainted.
+            ' otherwise show unpainted. Under Mono the window paints only once its pending
+            ' messages are handled, so DoEvents comes first.
+            Application.DoEvents()
             SplashScreen.Update()
             System.Threading.Thread.Sleep(3000) ' Simulates loading things
             SplashScreen.Opacity = 0.9

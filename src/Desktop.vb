@@ -1,0 +1,3 @@
+Public Class Desktop
+
+End Class

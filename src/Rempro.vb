@@ -1,0 +1,3 @@
+Public Class Rempro
+
+End Class

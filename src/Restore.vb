@@ -1,0 +1,3 @@
+Public Class Restore
+
+End Class

@@ -1,0 +1,3 @@
+Public Class calculator
+
+End Class

@@ -1,0 +1,3 @@
+Public Class clean
+
+End Class

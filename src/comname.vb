@@ -1,0 +1,3 @@
+Public Class comname
+
+End Class

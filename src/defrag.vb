@@ -1,0 +1,3 @@
+Public Class defrag
+
+End Class

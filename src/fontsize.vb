@@ -1,0 +1,3 @@
+Public Class fontsize
+
+End Class

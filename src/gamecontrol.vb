@@ -1,0 +1,3 @@
+Public Class gamecontrol
+
+End Class

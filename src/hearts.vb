@@ -1,0 +1,3 @@
+Public Class hearts
+
+End Class

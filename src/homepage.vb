@@ -1,0 +1,3 @@
+Public Class homepage
+
+End Class

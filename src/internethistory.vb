@@ -1,0 +1,3 @@
+Public Class internethistory
+
+End Class

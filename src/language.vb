@@ -1,0 +1,3 @@
+Public Class language
+
+End Class

@@ -1,0 +1,3 @@
+Public Class minesweeper
+
+End Class

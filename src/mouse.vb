@@ -1,0 +1,3 @@
+Public Class mouse
+
+End Class

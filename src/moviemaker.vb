@@ -1,0 +1,3 @@
+Public Class moviemaker
+
+End Class

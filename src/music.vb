@@ -1,0 +1,3 @@
+Public Class music
+
+End Class

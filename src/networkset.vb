@@ -1,0 +1,3 @@
+Public Class networkset
+
+End Class

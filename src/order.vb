@@ -1,0 +1,3 @@
+Public Class order
+
+End Class

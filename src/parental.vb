@@ -1,0 +1,3 @@
+Public Class parental
+
+End Class

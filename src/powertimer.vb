@@ -1,0 +1,3 @@
+Public Class powertimer
+
+End Class

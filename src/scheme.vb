@@ -1,0 +1,3 @@
+Public Class scheme
+
+End Class

@@ -1,0 +1,3 @@
+Public Class screensaver
+
+End Class

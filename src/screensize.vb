@@ -1,0 +1,3 @@
+Public Class screensize
+
+End Class

@@ -1,0 +1,3 @@
+Public Class security
+
+End Class

@@ -1,0 +1,3 @@
+Public Class serial
+
+End Class

@@ -1,0 +1,3 @@
+Public Class sleep
+
+End Class

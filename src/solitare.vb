@@ -1,0 +1,3 @@
+Public Class solitare
+
+End Class

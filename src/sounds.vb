@@ -1,0 +1,3 @@
+Public Class sounds
+
+End Class

@@ -1,0 +1,3 @@
+Public Class spider
+
+End Class

@@ -1,0 +1,3 @@
+Public Class volume
+
+End Class

@@ -1,0 +1,3 @@
+Public Class welcomecenter
+
+End Class
