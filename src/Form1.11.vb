@@ -323,15 +323,18 @@ Partial Public Class Form1
     ''' not changed on load; only the buttons advance it.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The counter's states, all different; a1 stays Nothing, which is what a new machine holds.
+        a = "a" : b = "b" : c = "c" : d = "d" : ee = "ee" : ff = "ff" : g = "g" : h = "h" : i = "i" : j = "j" : k = "k" : l = "l" : m = "m" : n = "n" : o = "o" : p = "p" : q = "q" : r = "r" : s = "s" : t = "t" : u = "u" : v = "v" : w = "w" : x = "x" : y = "y" : z = "z" : aa = "aa" : bb = "bb" : cc = "cc" : dd = "dd"
+        odr = New order
         Dim key2 As Microsoft.Win32.RegistryKey
         Dim chkvalue2 As Object
         key2 = Microsoft.Win32.Registry.LocalMachine
         key2 = key2.OpenSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment")
         chkvalue2 = key2.GetValue("PROCESSOR_ARCHITECTURE")
-        ' Only these two exact strings are handled. Any other value skips both the exit and the
-        ' title update, and the form opens normally.
+        ' Only these two exact strings are handled: 64-bit Windows stores "AMD64", 32-bit "x86".
+        ' Any other value skips both the exit and the title update, and the form opens normally.
         Select Case chkvalue2
-            Case "amd64"
+            Case "AMD64"
 
                 ' The window is hidden first so it is not seen behind the message box before the
                 ' exit.

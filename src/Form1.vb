@@ -13,7 +13,7 @@ Partial Public Class Form1
     Public a1, a, b, c, d, ee, ff, g, h, i, j, k, l, m, n, o, p, q, r, s, t, u, v, w, x, y, z, aa, bb, cc, dd As String
 
     ''' <summary>
-    ''' Shown instead of a tool once the counter holds dd. This form never creates it.
+    ''' Shown instead of a tool once the counter holds dd. Created in Form1_Load.
     ''' </summary>
     Public odr As order
 #End Region

@@ -1,3 +1,11 @@
 Public Class order
 
+    Private Sub order_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Form1 keeps this one instance in odr and shows it again on every later click, so the
+        ' user leaving it hides it instead of disposing it. Application.Exit still closes it.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
+    End Sub
 End Class
