@@ -319,6 +319,13 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' The tray icon shows while this window is hidden, and only then.
+    ''' </summary>
+    Private Sub Form1_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        NotifyIcon1.Visible = Not Me.Visible
+    End Sub
+
+    ''' <summary>
     ''' Checks the system architecture, then shows the remaining uses in the title. The counter is
     ''' not changed on load; only the buttons advance it.
     ''' </summary>
