@@ -8,4 +8,10 @@ Public Class order
             Me.Hide()
         End If
     End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim registration As New serial
+        registration.Show()
+        Me.Hide()
+    End Sub
 End Class

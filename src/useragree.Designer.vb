@@ -52,6 +52,7 @@ Partial Class useragree
         '
         'ListBox1
         '
+        Me.ListBox1.BackColor = System.Drawing.SystemColors.Window
         Me.ListBox1.FormattingEnabled = True
         Me.ListBox1.Items.AddRange(New Object() { _
             "PLEASE READ THIS END USER LISCENSE AGREEMENT AND DISCLAIMER OF LIABILITY", _
@@ -208,6 +209,7 @@ Partial Class useragree
         '
         'Button1
         '
+        Me.Button1.BackColor = System.Drawing.SystemColors.Control
         Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button1.Location = New System.Drawing.Point(11, 17)
         Me.Button1.Name = "Button1"
