@@ -4,11 +4,17 @@
 ''' </summary>
 <SetUpFixture>
 Public Class TemporaryRegistry
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+
     <OneTimeSetUp>
     Public Sub Seed()
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         FileIO.FileSystem.CopyDirectory(IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "registry"), folder)
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", folder)
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub Remove()
+        IO.Directory.Delete(folder, True)
     End Sub
 End Class
 
