@@ -1,6 +1,6 @@
 Public Class order
 
-    Private Sub order_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub order_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Form1 keeps this one instance in odr and shows it again on every later click, so the
         ' user leaving it hides it instead of disposing it. Application.Exit still closes it.
         If e.CloseReason = CloseReason.UserClosing Then
