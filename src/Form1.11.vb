@@ -300,7 +300,6 @@ Partial Public Class Form1
     ''' shown.
     ''' </summary>
     Private Sub OpenControlBoardToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenControlBoardToolStripMenuItem.Click
-        Dim frm As New Form1
         NotifyIcon1.Visible = False
         Me.Show()
         Me.WindowState = FormWindowState.Maximized
@@ -312,7 +311,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub NotifyIcon1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyIcon1.DoubleClick
-        Dim frm As New Form1
         NotifyIcon1.Visible = False
         Me.Show()
         Me.WindowState = FormWindowState.Maximized
