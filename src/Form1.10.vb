@@ -304,11 +304,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same count and order-form rules as the language button, but it opens the sounds form. The
-    ''' local is named gamecontrol but holds a sounds instance.
+    ''' Same count and order-form rules as the language button, but it opens the sounds form.
     ''' </summary>
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
-        Dim gamecontrol As sounds = New sounds
+        Dim sounds As sounds = New sounds
         Dim newreg As Microsoft.Win32.RegistryKey
         newreg = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software", True)
         Dim theValue = newreg.CreateSubKey("geb2")
@@ -317,124 +316,124 @@ Partial Public Class Form1
 
         If gets = a1 Then
             theValue.SetValue("timesrun", a)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = a Then
             theValue.SetValue("timesrun", b)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = b Then
 
             theValue.SetValue("timesrun", c)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = c Then
 
             theValue.SetValue("timesrun", d)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = d Then
             theValue.SetValue("timesrun", ee)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = ee Then
             theValue.SetValue("timesrun", ff)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = ff Then
             theValue.SetValue("timesrun", g)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = g Then
             theValue.SetValue("timesrun", h)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = h Then
             theValue.SetValue("timesrun", i)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = i Then
             theValue.SetValue("timesrun", j)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = j Then
             theValue.SetValue("timesrun", k)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = k Then
             theValue.SetValue("timesrun", l)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = l Then
             theValue.SetValue("timesrun", m)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = m Then
             theValue.SetValue("timesrun", n)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = n Then
             theValue.SetValue("timesrun", o)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = o Then
             odr.Show()
             Me.Hide()
         ElseIf gets = p Then
             theValue.SetValue("timesrun", q)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = q Then
             theValue.SetValue("timesrun", r)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = r Then
             theValue.SetValue("timesrun", s)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = s Then
             theValue.SetValue("timesrun", t)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = t Then
             theValue.SetValue("timesrun", u)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = u Then
             theValue.SetValue("timesrun", v)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = v Then
             theValue.SetValue("timesrun", w)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = w Then
             theValue.SetValue("timesrun", x)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = x Then
             theValue.SetValue("timesrun", y)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = y Then
             theValue.SetValue("timesrun", z)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = z Then
             theValue.SetValue("timesrun", aa)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = aa Then
             theValue.SetValue("timesrun", bb)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = bb Then
             theValue.SetValue("timesrun", cc)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = cc Then
             theValue.SetValue("timesrun", dd)
-            gamecontrol.Show()
+            sounds.Show()
             Me.Hide()
         ElseIf gets = dd Then
             odr.Show()

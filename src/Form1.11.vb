@@ -160,133 +160,133 @@ Partial Public Class Form1
     ''' value. A use from either button counts against one total.
     ''' </summary>
     Private Sub Button37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button37.Click
-        Dim hearts As New parental
+        Dim parental As New parental
         Dim localKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software", True)
         Dim folderKey As RegistryKey = localKey.CreateSubKey("geb2")
         folderKey.CreateSubKey("timesrun")
         Dim Test As Object = folderKey.GetValue("timesrun")
         If Test = a1 Then
             folderKey.SetValue("timesrun", a)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = a Then
             folderKey.SetValue("timesrun", b)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = b Then
             folderKey.SetValue("timesrun", c)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = c Then
             folderKey.SetValue("timesrun", d)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = d Then
             folderKey.SetValue("timesrun", ee)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = ee Then
             folderKey.SetValue("timesrun", ff)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = ff Then
             folderKey.SetValue("timesrun", g)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = g Then
             folderKey.SetValue("timesrun", h)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = h Then
             folderKey.SetValue("timesrun", i)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = i Then
             folderKey.SetValue("timesrun", j)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = j Then
             folderKey.SetValue("timesrun", k)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = k Then
             folderKey.SetValue("timesrun", l)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = l Then
             folderKey.SetValue("timesrun", m)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = m Then
             folderKey.SetValue("timesrun", n)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = n Then
             folderKey.SetValue("timesrun", o)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = o Then
             ' Here o still advances to p and opens the screen. After that, this button keeps
             ' stepping through p to dd, while the load title only covers a1 to o.
             folderKey.SetValue("timesrun", p)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
 
         ElseIf Test = p Then
             folderKey.SetValue("timesrun", q)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = q Then
             folderKey.SetValue("timesrun", r)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = r Then
             folderKey.SetValue("timesrun", s)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = s Then
             folderKey.SetValue("timesrun", t)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = t Then
             folderKey.SetValue("timesrun", u)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = u Then
             folderKey.SetValue("timesrun", v)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = v Then
             folderKey.SetValue("timesrun", w)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = w Then
             folderKey.SetValue("timesrun", x)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = x Then
             folderKey.SetValue("timesrun", y)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = y Then
             folderKey.SetValue("timesrun", z)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = z Then
             folderKey.SetValue("timesrun", aa)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = aa Then
             folderKey.SetValue("timesrun", bb)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = bb Then
             folderKey.SetValue("timesrun", cc)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = cc Then
             folderKey.SetValue("timesrun", dd)
-            hearts.Show()
+            parental.Show()
             Me.Hide()
         ElseIf Test = dd Then
             odr.Show()
